@@ -8,7 +8,6 @@ Partial Public Class Form1
     Friend WithEvents ComboBox6 As System.Windows.Forms.ComboBox
     Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
 
-    Dim Anima() As Integer
     ''' <summary>
     ''' Category picker for the second extra slot. It resets this slot's bonuses and affinity,
     ''' refills the item list for the new category, then recalculates the totals.
