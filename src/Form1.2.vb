@@ -8,6 +8,139 @@ Partial Public Class Form1
     Friend WithEvents ComboBox6 As System.Windows.Forms.ComboBox
     Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
 
+    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox2.SelectedIndexChanged
+        ComboBox8.Items.Clear()
+        ComboBox8.Text = "アイテム選択"
+        For i = 0 To 14
+            Eq1(i) = 0
+        Next
+        NoAnima(0) = 0
+        Select ComboBox2.SelectedIndex
+            Case 0
+                ComboBox8.Enabled = False
+            Case 1
+                ComboBox8.Enabled = True
+                ComboBox8.Items.AddRange(Sword)
+            Case 2
+                ComboBox8.Enabled = True
+                ComboBox8.Items.AddRange(Axs)
+            Case 3
+                ComboBox8.Enabled = True
+                ComboBox8.Items.AddRange(Meith)
+            Case 4
+                ComboBox8.Enabled = True
+                ComboBox8.Items.AddRange(Spire)
+            Case 5
+                ComboBox8.Enabled = True
+                ComboBox8.Items.AddRange(Arrow)
+        End Select
+        Keisan()
+    End Sub
+    Private Sub ComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox3.SelectedIndexChanged
+        ComboBox9.Items.Clear()
+        ComboBox9.Text = "アイテム選択"
+        For i = 0 To 14
+            Eq2(i) = 0
+        Next
+        NoAnima(1) = 0
+        Select ComboBox3.SelectedIndex
+            Case 0
+                ComboBox9.Enabled = False
+            Case 1
+                ComboBox9.Enabled = True
+                ComboBox9.Items.AddRange(Sword)
+            Case 2
+                ComboBox9.Enabled = True
+                ComboBox9.Items.AddRange(Axs)
+            Case 3
+                ComboBox9.Enabled = True
+                ComboBox9.Items.AddRange(Meith)
+            Case 4
+                ComboBox9.Enabled = True
+                ComboBox9.Items.AddRange(Spire)
+            Case 5
+                ComboBox9.Enabled = True
+                ComboBox9.Items.AddRange(Arrow)
+            Case 6
+                ComboBox9.Enabled = True
+                ComboBox9.Items.AddRange(Shield)
+        End Select
+        Keisan()
+    End Sub
+    Private Sub ComboBox4_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox4.SelectedIndexChanged
+        ComboBox10.Items.Clear()
+        ComboBox10.Text = "アイテム選択"
+        For i = 0 To 14
+            Eq3(i) = 0
+        Next
+        NoAnima(2) = 0
+        Select ComboBox4.SelectedIndex
+            Case 0
+                ComboBox10.Enabled = False
+            Case 1
+                ComboBox10.Enabled = True
+                ComboBox10.Items.AddRange(Shotes)
+            Case 2
+                ComboBox10.Enabled = True
+                ComboBox10.Items.AddRange(Armor)
+            Case 3
+                ComboBox10.Enabled = True
+                ComboBox10.Items.AddRange(Head)
+            Case 4
+                ComboBox10.Enabled = True
+                ComboBox10.Items.AddRange(Arms)
+            Case 5
+                ComboBox10.Enabled = True
+                ComboBox10.Items.AddRange(Shoes)
+            Case 6
+                ComboBox10.Enabled = True
+                ComboBox10.Items.AddRange(Tool)
+            Case 7
+                ComboBox10.Enabled = True
+                ComboBox10.Items.AddRange(Cvel)
+            Case 8
+                ComboBox10.Enabled = True
+                ComboBox10.Items.AddRange(Etc)
+        End Select
+        Keisan()
+    End Sub
+    Private Sub ComboBox5_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox5.SelectedIndexChanged
+        ComboBox11.Items.Clear()
+        ComboBox11.Text = "アイテム選択"
+        For i = 0 To 14
+            Eq4(i) = 0
+        Next
+        NoAnima(3) = 0
+        Select ComboBox5.SelectedIndex
+            Case 0
+                ComboBox11.Enabled = False
+            Case 1
+                ComboBox11.Enabled = True
+                ComboBox11.Items.AddRange(Shotes)
+            Case 2
+                ComboBox11.Enabled = True
+                ComboBox11.Items.AddRange(Armor)
+            Case 3
+                ComboBox11.Enabled = True
+                ComboBox11.Items.AddRange(Head)
+            Case 4
+                ComboBox11.Enabled = True
+                ComboBox11.Items.AddRange(Arms)
+            Case 5
+                ComboBox11.Enabled = True
+                ComboBox11.Items.AddRange(Shoes)
+            Case 6
+                ComboBox11.Enabled = True
+                ComboBox11.Items.AddRange(Tool)
+            Case 7
+                ComboBox11.Enabled = True
+                ComboBox11.Items.AddRange(Cvel)
+            Case 8
+                ComboBox11.Enabled = True
+                ComboBox11.Items.AddRange(Etc)
+        End Select
+        Keisan()
+    End Sub
     ''' <summary>
     ''' Category picker for the second extra slot. It resets this slot's bonuses and affinity,
     ''' refills the item list for the new category, then recalculates the totals.

@@ -56,6 +56,15 @@ Partial Public Class Form1
         InitializeComponent()
     End Sub
 
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ComboBox2.Items.AddRange(Wep1)
+        ComboBox3.Items.AddRange(Wep2)
+        ComboBox4.Items.AddRange(Arm)
+        ComboBox5.Items.AddRange(Arm)
+        ComboBox6.Items.AddRange(Arm)
+        ComboBox7.Items.AddRange(Arm)
+    End Sub
+
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
