@@ -242,6 +242,7 @@ Partial Public Class Form1
                         Eq2(0) = 20
                         Eq2(1) = 1
                         Eq2(14) = 1
+                        Anima(2) = 1
                     Case 6
                         Eq2(0) = 10
                         Anima(2) = 1
