@@ -1,5 +1,3 @@
-Imports System.Windows.Forms
-
 Friend Module Picks
     Function ShownForm() As Form1
         Dim form As New Form1()
