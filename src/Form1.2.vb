@@ -43,6 +43,7 @@ Partial Public Class Form1
             Eq2(i) = 0
         Next
         NoAnima(1) = 0
+        TextBox22.Clear()
         Select ComboBox3.SelectedIndex
             Case 0
                 ComboBox9.Enabled = False

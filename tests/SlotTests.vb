@@ -18,6 +18,8 @@ Public Class SlotTests
             Assert.Equal("10", form.TextBox6.Text)
             Assert.Equal("20", form.TextBox17.Text)
             Assert.Equal("3", form.TextBox19.Text)
+            form.ComboBox3.SelectedIndex = 0 ' なし
+            Assert.Equal("", form.TextBox22.Text)
         End Using
     End Sub
 
